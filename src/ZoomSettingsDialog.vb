@@ -7,6 +7,9 @@ Public Class ZoomSettingsDialog
     Private ZoomSettings As New Settings1
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        ZoomSettings.ZoomLevel = ListBoxPercentage.SelectedIndex + 10
+        ZoomSettings.ViewCharSize = ComboBoxCharSize.SelectedIndex + 8
+        ZoomSettings.Save()
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
