@@ -108,7 +108,7 @@ Public Class ZoomSettingsDialogTests
     End Sub
 
     <Test>
-    Public Sub EnterKeepsTheChoiceAndEscapeLeavesItSaved()
+    Public Sub OkKeepsTheChoiceAndCancelLeavesItSaved()
         SaveSettings(120, 12)
         Dim result = ShowAndDo(
             Sub(d)
