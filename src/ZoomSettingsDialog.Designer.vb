@@ -33,7 +33,7 @@ Partial Class ZoomSettingsDialog
         Me.btn100Perc = New System.Windows.Forms.RadioButton
         Me.btn200Perc = New System.Windows.Forms.RadioButton
         Me.ComboBoxCharSize = New System.Windows.Forms.ComboBox
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.lblCharSize = New System.Windows.Forms.Label
         Me.TableLayoutPanel1.SuspendLayout()
         Me.grpStandardZoomLevel.SuspendLayout()
         Me.SuspendLayout()
@@ -105,10 +105,10 @@ Partial Class ZoomSettingsDialog
         resources.ApplyResources(Me.ComboBoxCharSize, "ComboBoxCharSize")
         Me.ComboBoxCharSize.Name = "ComboBoxCharSize"
         '
-        'Label1
+        'lblCharSize
         '
-        resources.ApplyResources(Me.Label1, "Label1")
-        Me.Label1.Name = "Label1"
+        resources.ApplyResources(Me.lblCharSize, "lblCharSize")
+        Me.lblCharSize.Name = "lblCharSize"
         '
         'ZoomSettingsDialog
         '
@@ -116,7 +116,7 @@ Partial Class ZoomSettingsDialog
         resources.ApplyResources(Me, "$this")
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblCharSize)
         Me.Controls.Add(Me.ComboBoxCharSize)
         Me.Controls.Add(Me.grpStandardZoomLevel)
         Me.Controls.Add(Me.TableLayoutPanel1)
@@ -142,6 +142,6 @@ Partial Class ZoomSettingsDialog
     Friend WithEvents lblPerc As System.Windows.Forms.Label
     Friend WithEvents ListBoxPercentage As System.Windows.Forms.ListBox
     Friend WithEvents ComboBoxCharSize As System.Windows.Forms.ComboBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblCharSize As System.Windows.Forms.Label
 
 End Class

@@ -47,7 +47,7 @@ Public Class ZoomSettingsDialogTests
                 Assert.AreEqual(12, d.ComboBoxCharSize.SelectedItem)
                 Assert.AreSame(d.grpStandardZoomLevel, d.btn75Perc.Parent)
                 Assert.AreEqual({"75%", "100%", "200%"}, {d.btn75Perc.Text, d.btn100Perc.Text, d.btn200Perc.Text})
-                For Each labelled As Control In {d, d.grpStandardZoomLevel, d.lblPerc, d.Label1, d.OK_Button, d.Cancel_Button}
+                For Each labelled As Control In {d, d.grpStandardZoomLevel, d.lblPerc, d.lblCharSize, d.OK_Button, d.Cancel_Button}
                     Assert.IsNotEmpty(labelled.Text, labelled.Name)
                 Next
                 AssertLaidOut(d)
