@@ -34,7 +34,7 @@ Public Class ZoomSettingsDialog
         If ZoomSettings.ZoomLevel >= 10 Then
             ' Setting the selection raises SelectedValueChanged, so a saved 75, 100 or 200 also
             ' checks its radio button when the dialog opens.
-            ListBoxPercentage.SelectedIndex = Me.ListBoxPercentage.FindString(CStr(ZoomSettings.ZoomLevel) & "%")
+            ListBoxPercentage.SelectedIndex = Me.ListBoxPercentage.FindString(ZoomSettings.ZoomLevel & "%")
         End If
 
 
