@@ -57,24 +57,20 @@ Public Class ZoomSettingsDialog
     End Sub
 
     Private Sub btn200Perc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn200Perc.Click
-        Dim iSelected As Integer = Me.ListBoxPercentage.FindString("200%")
-        ListBoxPercentage.SetSelected(iSelected, True)
+        ListBoxPercentage.SetSelected(Me.ListBoxPercentage.FindString("200%"), True)
     End Sub
 
     Private Sub btn100Perc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn100Perc.Click
-        Dim iSelected As Integer = Me.ListBoxPercentage.FindString("100%")
-        ListBoxPercentage.SetSelected(iSelected, True)
+        ListBoxPercentage.SetSelected(Me.ListBoxPercentage.FindString("100%"), True)
     End Sub
 
     Private Sub btn75Perc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn75Perc.Click
-        Dim iSelected As Integer = Me.ListBoxPercentage.FindString("75%")
-        ListBoxPercentage.SetSelected(iSelected, True)
+        ListBoxPercentage.SetSelected(Me.ListBoxPercentage.FindString("75%"), True)
 
     End Sub
 
     Private Sub ListBoxPercentage_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxPercentage.SelectedValueChanged
-        Dim SelectedItem As String = ListBoxPercentage.SelectedItem.ToString
-        Select Case SelectedItem
+        Select Case ListBoxPercentage.SelectedItem.ToString
             Case "75%"
                 btn75Perc.Checked = True
             Case "100%"
